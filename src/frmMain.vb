@@ -11,7 +11,7 @@ Public Class frmMain
 
     Private Sub frmMain_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
 
-        lstCommPorts.DataSource = strPorts
+        lstCommPorts.Items.AddRange(strPorts)
 
     End Sub
 
