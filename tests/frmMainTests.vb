@@ -25,9 +25,9 @@ Public Class frmMainTests
 
         Dim strExe As String = New Uri(GetType(DisplayCommPorts.frmMain).Assembly.CodeBase).LocalPath
         Dim procFirst As Process = Process.Start("mono", """" & strExe & """")
-        Dim procNext As Process = Nothing
+        Dim procClick As Process = Nothing, procNext As Process = Nothing
         Try
-            Dim procClick As Process = Process.Start("xdotool", "search --sync --onlyvisible --name ^&Refresh$ mousemove --window %1 10 10 click 1")
+            procClick = Process.Start("xdotool", "search --sync --onlyvisible --name ^&Refresh$ mousemove --window %1 10 10 click 1")
             Assert.True(procClick.WaitForExit(30000) AndAlso procClick.ExitCode = 0, "Refresh was not clicked")
             Assert.True(procFirst.WaitForExit(30000), "the program did not end on Refresh")
             For Each strDir As String In IO.Directory.GetDirectories("/proc")
@@ -39,7 +39,7 @@ Public Class frmMainTests
             Next
             Assert.NotNull(procNext)
         Finally
-            For Each proc As Process In {procFirst, procNext}
+            For Each proc As Process In {procFirst, procClick, procNext}
                 If proc IsNot Nothing AndAlso Not proc.HasExited Then proc.Kill()
             Next
         End Try
